@@ -63,4 +63,26 @@ Public Class ProgramTests
         Assert.Equal(0, run.ExitCode)
         Assert.EndsWith(" Please enter your choice:  " & vbLf, run.Output)
     End Sub
+
+    <Fact>
+    Public Sub EachModuleOpensTheLinkOfTheSittingItShows()
+        Dim prefixes = {"C1", "C2", "FP1", "S1", "S2", "M1"}
+        Dim run = Start("1", "", "2", "2", "", "2", "3", "", "2", "4", "", "2", "5", "", "2", "6", "", "2", "7")
+        Dim picks = Regex.Matches(run.Output, "\nChosen paper: (Jan|June) (\d{4})\nOpening http://vle\.woodhouse\.ac\.uk/topicdocs/maths/PastPapersfile/(\w+)\.pdf\n\nEnter 2 if you like to go back")
+        Assert.Equal(6, picks.Count)
+        For i = 0 To 5
+            Dim month = picks(i).Groups(1).Value, year = picks(i).Groups(2).Value
+            Assert.Equal(prefixes(i) & year & If(month = "Jan", "January", If(year = "2009", "MayP", "May")), picks(i).Groups(3).Value)
+        Next
+        Assert.Equal(0, run.ExitCode)
+    End Sub
+
+    <Fact>
+    Public Sub AfterAPickOneDrawsAgainAndTwoReturnsToMenu()
+        Dim run = Start("1", "", "1", "", "x", "3", "2", "7")
+        Assert.Equal(2, Count(run.Output, "Chosen paper: "))
+        Assert.Matches("(?s)Please enter something that is relevent! Press enter to continue\n.*" &
+            "Please enter 1 or 2\. Any other values will not be accepted!\n.*" & MenuPattern, run.Output)
+        Assert.Equal(2, Count(run.Output, Menu))
+    End Sub
 End Class
