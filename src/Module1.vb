@@ -98,9 +98,10 @@ Module Module1
     ''' </summary>
     Function GetMainMenuChoice()
         Dim input = "" : Console.Write(" Please enter your choice:  ")
-        ' Console.ReadLine returns Nothing when input has ended. IsNumeric(Nothing) is False, so
-        ' that case goes to the re-prompt branch.
+        ' Console.ReadLine returns Nothing when input has ended. No answer can follow, so the
+        ' program exits as choice 7 does instead of prompting again.
         input = Console.ReadLine() : Console.WriteLine()
+        If input Is Nothing Then Call System.Environment.Exit(0)
         If IsNumeric(input) Then
             ' This is a string comparison. Numeric text such as "01" or "1.0" passes IsNumeric but
             ' is still rejected here, so only the exact texts "1" to "9" get through.
@@ -230,6 +231,7 @@ LeMainBlock:
 ReselectOver:
         Console.WriteLine() : Console.WriteLine("Enter 2 if you like to go back to module selection or Enter 1 if you would like to find another random paper...") : Console.WriteLine("") : Console.Write("Selected option: ")
         usr_choice = Console.ReadLine()
+        If usr_choice Is Nothing Then Call System.Environment.Exit(0)
         ' IsNumeric must be tested before the comparisons with 1 and 2. Those comparisons convert
         ' usr_choice to a number, and non-numeric text would throw InvalidCastException there.
         If not IsNumeric(usr_choice) Then
@@ -321,6 +323,7 @@ LeMainBlock:
 ReselectOver:
         Console.WriteLine() : Console.WriteLine("Enter 2 if you like to go back to module selection or Enter 1 if you would like to find another random paper...") : Console.WriteLine("") : Console.Write("Selected option: ")
         usr_choice = Console.ReadLine()
+        If usr_choice Is Nothing Then Call System.Environment.Exit(0)
         ' Tested first so the numeric comparisons below never see non-numeric text.
         If not IsNumeric(usr_choice) Then
             Console.Clear() : Console.WriteLine("Please enter something that is relevent! Press enter to continue")
@@ -408,6 +411,7 @@ LeMainBlock:
 ReselectOver:
         Console.WriteLine() : Console.WriteLine("Enter 2 if you like to go back to module selection or Enter 1 if you would like to find another random paper...") : Console.WriteLine("") : Console.Write("Selected option: ")
         usr_choice = Console.ReadLine()
+        If usr_choice Is Nothing Then Call System.Environment.Exit(0)
         ' Must stay ahead of the comparisons with 1 and 2, which convert the text to a number.
         If not IsNumeric(usr_choice) Then
             Console.Clear() : Console.WriteLine("Please enter something that is relevent! Press enter to continue")
@@ -494,6 +498,7 @@ LeMainBlock:
 ReselectOver:
         Console.WriteLine() : Console.WriteLine("Enter 2 if you like to go back to module selection or Enter 1 if you would like to find another random paper...") : Console.WriteLine("") : Console.Write("Selected option: ")
         usr_choice = Console.ReadLine()
+        If usr_choice Is Nothing Then Call System.Environment.Exit(0)
         ' Guards the numeric conversion in the next two tests.
         If not IsNumeric(usr_choice) Then
             Console.Clear() : Console.WriteLine("Please enter something that is relevent! Press enter to continue")
@@ -579,6 +584,7 @@ LeMainBlock:
 ReselectOver:
         Console.WriteLine() : Console.WriteLine("Enter 2 if you like to go back to module selection or Enter 1 if you would like to find another random paper...") : Console.WriteLine("") : Console.Write("Selected option: ")
         usr_choice = Console.ReadLine()
+        If usr_choice Is Nothing Then Call System.Environment.Exit(0)
         ' Guards the numeric conversion in the next two tests.
         If not IsNumeric(usr_choice) Then
             Console.Clear() : Console.WriteLine("Please enter something that is relevent! Press enter to continue")
@@ -664,6 +670,7 @@ LeMainBlock:
 ReselectOver:
         Console.WriteLine() : Console.WriteLine("Enter 2 if you like to go back to module selection or Enter 1 if you would like to find another random paper...") : Console.WriteLine("") : Console.Write("Selected option: ")
         usr_choice = Console.ReadLine()
+        If usr_choice Is Nothing Then Call System.Environment.Exit(0)
         ' Guards the numeric conversion in the next two tests.
         If not IsNumeric(usr_choice) Then
             Console.Clear() : Console.WriteLine("Please enter something that is relevent! Press enter to continue")
