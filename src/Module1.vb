@@ -149,7 +149,7 @@ Module Module1
     ''' </summary>
     Sub Core1()
 ' Jumping back here runs the Dim below again, so each "find another" request gets a fresh pick.
-LeMainBlock:
+FindRandomPaper:
         ' The upper bound of Next is exclusive, so Next(0, 19) yields 0 to 18, one value per Case
         ' below. Adding a sitting means adding a Case and raising 19 by one; otherwise the new
         ' Case is never reached.
@@ -241,7 +241,7 @@ ReselectOver:
             Console.Clear() : Console.WriteLine("Please enter 1 or 2. Any other values will not be accepted!")
             GoTo ReselectOver
         ElseIf usr_choice = 1
-            GoTo LeMainBlock
+            GoTo FindRandomPaper
         End If
         ' Reached only on an answer numerically equal to 2. It returns to the menu by calling
         ' Main_Body again.
@@ -253,7 +253,7 @@ ReselectOver:
     ''' call below.
     ''' </summary>
     Sub Core2()
-LeMainBlock:
+FindRandomPaper:
         ' Next(0, 19) yields 0 to 18, matching the Case values below.
         Dim chosen_paper As Integer = paper_rand.Next(0, 19)
         Console.Clear() : Console.WriteLine("This is Core 2! Application will find a random paper and launch it!") : Console.WriteLine("Please press <ENTER> to find a random paper...")
@@ -332,8 +332,8 @@ ReselectOver:
             Console.Clear() : Console.WriteLine("Please enter 1 or 2. Any other values will not be accepted!")
             GoTo ReselectOver
         ElseIf usr_choice = 1
-            ' Going back to LeMainBlock re-runs the Dim, so a new paper is drawn.
-            GoTo LeMainBlock
+            ' Going back to FindRandomPaper re-runs the Dim, so a new paper is drawn.
+            GoTo FindRandomPaper
         End If
         Call Main_Body()
     End Sub ' CORE2
@@ -342,7 +342,7 @@ ReselectOver:
     ''' Same flow as Core1 with the FP1 file prefix and the same 19 sittings in the same order.
     ''' </summary>
     Sub FurtherPure1()
-LeMainBlock:
+FindRandomPaper:
         ' The exclusive upper bound gives 0 to 18, one per Case below.
         Dim chosen_paper As Integer = paper_rand.Next(0, 19)
         Console.Clear() : Console.WriteLine("This is Further Pure 1! Application will find a random paper and launch it!") : Console.WriteLine("Please press <ENTER> to find a random paper...")
@@ -420,7 +420,7 @@ ReselectOver:
             Console.Clear() : Console.WriteLine("Please enter 1 or 2. Any other values will not be accepted!")
             GoTo ReselectOver
         ElseIf usr_choice = 1
-            GoTo LeMainBlock
+            GoTo FindRandomPaper
         End If
         Call Main_Body()
     End Sub
@@ -430,7 +430,7 @@ ReselectOver:
     ''' other module.
     ''' </summary>
     Sub Statistics1()
-LeMainBlock:
+FindRandomPaper:
         ' Yields 0 to 18; raise the bound if a Case is added.
         Dim chosen_paper As Integer = paper_rand.Next(0, 19)
         Console.Clear() : Console.WriteLine("This is Statistics 1! Application will find a random paper and launch it!") : Console.WriteLine("Please press <ENTER> to find a random paper...")
@@ -507,7 +507,7 @@ ReselectOver:
             Console.Clear() : Console.WriteLine("Please enter 1 or 2. Any other values will not be accepted!")
             GoTo ReselectOver
         ElseIf usr_choice = 1
-            GoTo LeMainBlock
+            GoTo FindRandomPaper
         End If
         Call Main_Body()
     End Sub
@@ -516,7 +516,7 @@ ReselectOver:
     ''' Same flow as Core1 with the S2 file prefix.
     ''' </summary>
     Sub Statistics2()
-LeMainBlock:
+FindRandomPaper:
         ' Yields 0 to 18, one value per Case below.
         Dim chosen_paper As Integer = paper_rand.Next(0, 19)
         Console.Clear() : Console.WriteLine("This is Statistics 2! Application will find a random paper and launch it!") : Console.WriteLine("Please press <ENTER> to find a random paper...")
@@ -593,7 +593,7 @@ ReselectOver:
             Console.Clear() : Console.WriteLine("Please enter 1 or 2. Any other values will not be accepted!")
             GoTo ReselectOver
         ElseIf usr_choice = 1
-            GoTo LeMainBlock
+            GoTo FindRandomPaper
         End If
         Call Main_Body()
     End Sub
@@ -602,7 +602,7 @@ ReselectOver:
     ''' Same flow as Core1 with the M1 file prefix.
     ''' </summary>
     Sub Mechanics1()
-LeMainBlock:
+FindRandomPaper:
         ' Yields 0 to 18, one value per Case below.
         Dim chosen_paper As Integer = paper_rand.Next(0, 19)
         Console.Clear() : Console.WriteLine("This is Mechanics 1! Application will find a random paper and launch it!") : Console.WriteLine("Please press <ENTER> to find a random paper...")
@@ -679,7 +679,7 @@ ReselectOver:
             Console.Clear() : Console.WriteLine("Please enter 1 or 2. Any other values will not be accepted!")
             GoTo ReselectOver
         ElseIf usr_choice = 1
-            GoTo LeMainBlock
+            GoTo FindRandomPaper
         End If
         Call Main_Body()
     End Sub
